@@ -40,7 +40,7 @@ Friend Module Ui
                      End Try
                  End Sub)
         If Not Done.Wait(TimeSpan.FromMinutes(2)) Then Throw New TimeoutException("UI work did not finish")
-        If Failure IsNot Nothing Then Throw New Exception(Failure.Message, Failure)
+        If Failure IsNot Nothing Then Throw New Exception(Failure.ToString(), Failure)
     End Sub
 
     ' Once form has been shown and its Shown handlers have returned, runs driver from the modal
@@ -79,12 +79,14 @@ Friend Module Ui
     End Sub
 
     ' Runs action; each message box it opens is read and closed. Returns their texts.
+    Private ReadOnly Answered As New HashSet(Of Form)
+
     Public Function MessagesOf(action As Action) As List(Of String)
         Dim Seen As New List(Of String)
         Dim Tick As New System.Windows.Forms.Timer With {.Interval = 20}
         AddHandler Tick.Tick, Sub()
                                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                      If f.GetType.Name = "MessageBoxForm" AndAlso f.Visible Then
+                                      If f.GetType.Name = "MessageBoxForm" AndAlso f.Visible AndAlso Answered.Add(f) Then
                                           Seen.Add(CStr(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
                                           f.Close()
                                       End If
