@@ -386,7 +386,7 @@ Public Class EasyAD
         EasyADReport.ShowDialog()
     End Sub
     Private Sub GroupsEmptyToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles GroupsEmptyToolStripMenuItem.Click
-        StrLDAPQuery = "(&(objectClass=group)(!member=*))"
+        StrLDAPQuery = "(&(objectClass=group)(!(member=*)))"
         EasyADReport.ShowDialog()
     End Sub
     Private Sub GroupsSecurityGroupsToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles GroupsSecurityGroupsToolStripMenuItem.Click

@@ -24,8 +24,8 @@ Public Class DirectoryTests
 
     ' A main window connected to the root domain, its tree loaded.
     Public Shared Function ConnectedMain(Optional user As String = "", Optional password As String = "") As Global.EasyAD.EasyAD
-        Dim Main As New Global.EasyAD.EasyAD
-        Dim Handle = Main.Handle
+        Dim Main = Ui.Forms.EasyAD
+        Dim Created = {Main.Handle, Main.TvContainers.Handle, Main.LvData.Handle}
         Global.EasyAD.EasyADShared.LoadDataObjects()
         Global.EasyAD.EasyADShared.ADView = Global.EasyAD.EasyADShared.ADViewMode.UsersComputers
         Assert.Empty(Connect(Main, RootDomain, user, password))
@@ -113,6 +113,112 @@ Public Class DirectoryTests
                    Main.EasyADMenu.GetType.GetMethod("OnMenuActivate", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Main.EasyADMenu, {EventArgs.Empty})
                    Assert.True(Main.FindToolStripMenuItem.Enabled)
                    Assert.True(Main.ReplicationHealthCheckGlobalCatalogsToolStripMenuItem.Enabled)
+                   Main.Dispose()
+               End Sub)
+    End Sub
+End Class
+
+' Object properties, find and the reports, as the main window opens them.
+Public Class ObjectTests
+    ' Opens the properties of the named object in the main list; returns the dialog's texts.
+    Private Shared Function PropertiesOf(main As Global.EasyAD.EasyAD, name As String) As Dictionary(Of String, String)
+        Dim Shown As New Dictionary(Of String, String)
+        Dim Dialog = Ui.Forms.EasyADProperties
+        For Each Item As ListViewItem In main.LvData.Items
+            Item.Selected = Item.Text = name
+        Next
+        Ui.WhenShown(Dialog, Sub()
+                                 Shown("name") = Dialog.TxtObjectName.Text
+                                 Shown("canonical") = Dialog.TxtCanonicalName.Text
+                                 Shown("dn") = Dialog.TxtLDAPName.Text
+                                 Shown("guid") = Dialog.TxtGUID.Text
+                                 Shown("path") = Dialog.TxtPath.Text
+                                 Shown("class") = Dialog.TxtSchema.Text
+                                 Shown("attributes") = String.Join(";", Dialog.LvAttributes.Items.Cast(Of ListViewItem).Select(Function(i) i.Text & "=" & i.SubItems(1).Text.Trim))
+                                 Shown("memberOf") = If(Dialog.TabProperties.TabPages.Contains(Dialog.TabMemberOf), DirectoryTests.Texts(Dialog.LvMemberOf.Items), "no tab")
+                                 Shown("members") = If(Dialog.TabProperties.TabPages.Contains(Dialog.TabMember), DirectoryTests.Texts(Dialog.LvMember.Items), "no tab")
+                             End Sub)
+        main.ListViewPropertiesToolStripMenuItem.PerformClick()
+        Return Shown
+    End Function
+
+    <Fact>
+    Public Sub PropertiesShowTheObjectAndItsGroups()
+        Ui.Run(Sub()
+                   Dim Main = DirectoryTests.ConnectedMain()
+                   Main.TvContainers.SelectedNode = DirectoryTests.Node(Main.TvContainers.Nodes(0), "Users")
+                   Dim Admin = PropertiesOf(Main, "Administrator")
+                   Assert.Equal("CN=Administrator", Admin("name"))
+                   Assert.Equal("easyad.test\Users", Admin("canonical"))
+                   Assert.Equal(DirectoryTests.AdminDn, Admin("dn"))
+                   Assert.Equal("LDAP://easyad.test/" & DirectoryTests.AdminDn, Admin("path"))
+                   Assert.Equal("user", Admin("class"))
+                   Assert.Matches("^[0-9a-f]{8}-", Admin("guid"))
+                   Assert.Contains("sAMAccountName=Administrator", Admin("attributes"))
+                   Assert.DoesNotContain("memberOf", Admin("attributes"))
+                   Assert.Equal("Administrators,Domain Admins", Admin("memberOf"))
+                   Assert.Equal("no tab", Admin("members"))
+                   Dim Admins = PropertiesOf(Main, "Domain Admins")
+                   Assert.Equal("Administrator", Admins("members"))
+                   Assert.Equal("Administrators", Admins("memberOf"))
+                   Assert.Equal("no tab", PropertiesOf(Main, "Bob Jones")("memberOf"))
+                   Main.Dispose()
+               End Sub)
+    End Sub
+
+    ' Edit > Find with the given text; returns the names found.
+    Private Shared Function Find(main As Global.EasyAD.EasyAD, text As String) As String
+        Dim Found As String = Nothing
+        Dim Dialog = Ui.Forms.EasyADFind
+        Ui.WhenShown(Dialog, Sub()
+                                 Dialog.TxtFind.Text = text
+                                 Dialog.ButFind.PerformClick()
+                                 Ui.WaitFor(Function() Dialog.ButFind.Enabled)
+                                 Found = DirectoryTests.Texts(Dialog.LvResults.Items)
+                             End Sub)
+        main.FindToolStripMenuItem.PerformClick()
+        Return Found
+    End Function
+
+    <Fact>
+    Public Sub FindMatchesPersonsAndAccountNames()
+        Ui.Run(Sub()
+                   Dim Main = DirectoryTests.ConnectedMain()
+                   Assert.Equal("Alice Smith", Find(Main, "smith"))
+                   Assert.Equal("Sales Team", Find(Main, "sales"))
+                   Assert.Equal("Administrator,Administrators,Alice Smith,Bob Jones,Carol White,Dave Brown,DC01,DC02,Domain Admins,Empty Group,Erin Green,Frank Miller,Gina Hall,Sales Team,WS01,WS02", Find(Main, ""))
+                   Assert.Equal("", Find(Main, "a(b)\"))
+                   Main.Dispose()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ReportsListTheObjectsMatchingEachFilter()
+        Ui.Run(Sub()
+                   Dim Main = DirectoryTests.ConnectedMain()
+                   Dim Report = Function(item As ToolStripMenuItem) As String
+                                    Dim Found As String = Nothing
+                                    Dim Dialog = Ui.Forms.EasyADReport
+                                    Ui.WhenShown(Dialog, Sub()
+                                                             Ui.WaitFor(Function() Dialog.ButOK.Enabled)
+                                                             Found = DirectoryTests.Texts(Dialog.LvReport.Items)
+                                                         End Sub)
+                                    item.PerformClick()
+                                    Return Found
+                                End Function
+                   Assert.Equal("Administrator,Alice Smith,Bob Jones,Carol White,Dave Brown,Erin Green,Gina Hall", Report(Main.AllADUsersToolStripMenuItem))
+                   Assert.Equal("Bob Jones", Report(Main.UsersDisabledToolStripMenuItem))
+                   Assert.Equal("Carol White", Report(Main.UsersDontRequirePasswordToolStripMenuItem))
+                   Assert.Equal("Administrator,Erin Green", Report(Main.UsersPasswordNeverExpiresToolStripMenuItem))
+                   Assert.Equal("Alice Smith,Carol White,Dave Brown,Sales Team", Report(Main.UsersMailRecipientsToolStripMenuItem))
+                   Assert.Equal("Erin Green", Report(Main.UsersWithoutMailAddressToolStripMenuItem))
+                   Assert.Equal("Administrator", Report(Main.UsersAdministratorsToolStripMenuItem))
+                   Assert.Equal("Administrators,Domain Admins,Empty Group,Sales Team", Report(Main.AllGroupsToolStripMenuItem))
+                   Assert.Equal("Empty Group", Report(Main.GroupsEmptyToolStripMenuItem))
+                   Assert.Equal("Administrators,Domain Admins,Empty Group", Report(Main.GroupsSecurityGroupsToolStripMenuItem))
+                   Assert.Equal("Frank Miller", Report(Main.AllContactsToolStripMenuItem))
+                   Assert.Equal("DC01,DC02,WS01,WS02", Report(Main.AllComputersToolStripMenuItem))
+                   Assert.Equal("WS02", Report(Main.ComputersDisabledToolStripMenuItem))
                    Main.Dispose()
                End Sub)
     End Sub

@@ -32,7 +32,7 @@ Public Class ProgramTests
     <Fact>
     Public Sub ColumnClickSortsAscendingThenDescending()
         Ui.Run(Sub()
-                   Dim Main As New Global.EasyAD.EasyAD
+                   Dim Main = Ui.Forms.EasyAD
                    Dim ListHandle = Main.LvData.Handle
                    For Each Name As String In {"b", "c", "a"}
                        Main.LvData.Items.Add(New ListViewItem({Name, "user", " "}))
@@ -49,7 +49,7 @@ Public Class ProgramTests
     <Fact>
     Public Sub CopyPutsTheListOnTheClipboard()
         Ui.Run(Sub()
-                   Dim Main As New Global.EasyAD.EasyAD
+                   Dim Main = Ui.Forms.EasyAD
                    Main.LvData.Items.Add(New ListViewItem({"Alice", "user", "Sales "}))
                    Dim Messages = Ui.MessagesOf(Sub() Main.CopyToolStripMenuItem.PerformClick())
                    Assert.Equal("Data copied to clipboard", Messages.Single())
@@ -63,7 +63,7 @@ Public Class ProgramTests
         Ui.Run(Sub()
                    EasyADShared.ADForest = Nothing
                    EasyADShared.ADDomain = Nothing
-                   Dim Main As New Global.EasyAD.EasyAD
+                   Dim Main = Ui.Forms.EasyAD
                    Raise(Main.EasyADMenu, "OnMenuActivate", EventArgs.Empty)
                    Assert.False(Main.FindToolStripMenuItem.Enabled)
                    Assert.False(Main.ReplicationHealthCheckGlobalCatalogsToolStripMenuItem.Enabled)
@@ -77,7 +77,7 @@ Public Class ProgramTests
     <Fact>
     Public Sub AboutShowsTheVersion()
         Ui.Run(Sub()
-                   Dim Main As New Global.EasyAD.EasyAD
+                   Dim Main = Ui.Forms.EasyAD
                    Dim About = Ui.Forms.EasyADAbout
                    Ui.WhenShown(About, Sub() Assert.Equal("Version: " & GetType(EasyADAbout).Assembly.GetName().Version.ToString, About.lblVersion.Text))
                    Main.AboutToolStripMenuItem.PerformClick()
@@ -88,7 +88,7 @@ Public Class ProgramTests
     <Fact>
     Public Sub ExitClosesTheMainWindow()
         Ui.Run(Sub()
-                   Dim Main As New Global.EasyAD.EasyAD
+                   Dim Main = Ui.Forms.EasyAD
                    Main.ExitToolStripMenuItem.PerformClick()
                    Assert.True(Main.IsDisposed)
                End Sub)

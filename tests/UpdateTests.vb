@@ -2,7 +2,7 @@ Public Class UpdateTests
     Private Shared Function CheckForUpdate() As String
         Dim Shown As String = ""
         Ui.Run(Sub()
-                   Dim Main As New Global.EasyAD.EasyAD
+                   Dim Main = Ui.Forms.EasyAD
                    Dim Update = Ui.Forms.EasyADUpdate
                    Ui.WhenShown(Update, Sub() Shown = Update.Message.Text & If(Update.LorveNoLink.Visible, " [link]", ""))
                    Main.CheckForUpdateToolStripMenuItem.PerformClick()
