@@ -110,7 +110,7 @@ Public Class DirectoryTests
     Public Sub MenusAreEnabledOnceConnected()
         Ui.Run(Sub()
                    Dim Main = ConnectedMain()
-                   Main.EasyADMenu.GetType.GetMethod("OnMenuActivate", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Main.EasyADMenu, {EventArgs.Empty})
+                   Ui.Raise(Main.EasyADMenu, "OnMenuActivate", EventArgs.Empty)
                    Assert.True(Main.FindToolStripMenuItem.Enabled)
                    Assert.True(Main.ReplicationHealthCheckGlobalCatalogsToolStripMenuItem.Enabled)
                    Main.Dispose()

@@ -1,11 +1,5 @@
-Imports System.Reflection
-
 ' Jobs that need no directory: start, terms, sorting, copy, menus, update, about, exit.
 Public Class ProgramTests
-    Private Shared Sub Raise(target As Object, method As String, args As EventArgs)
-        target.GetType.GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {args.GetType}, Nothing).Invoke(target, {args})
-    End Sub
-
     <Fact>
     Public Sub SplashShowsVersionAndCopyright()
         Ui.Run(Sub()
@@ -38,9 +32,9 @@ Public Class ProgramTests
                        Main.LvData.Items.Add(New ListViewItem({Name, "user", " "}))
                    Next
                    Dim Names = Function() String.Join("", Main.LvData.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
-                   Raise(Main.LvData, "OnColumnClick", New ColumnClickEventArgs(0))
+                   Ui.Raise(Main.LvData, "OnColumnClick", New ColumnClickEventArgs(0))
                    Assert.Equal("abc", Names())
-                   Raise(Main.LvData, "OnColumnClick", New ColumnClickEventArgs(0))
+                   Ui.Raise(Main.LvData, "OnColumnClick", New ColumnClickEventArgs(0))
                    Assert.Equal("cba", Names())
                    Main.Dispose()
                End Sub)
@@ -64,7 +58,7 @@ Public Class ProgramTests
                    EasyADShared.ADForest = Nothing
                    EasyADShared.ADDomain = Nothing
                    Dim Main = Ui.Forms.EasyAD
-                   Raise(Main.EasyADMenu, "OnMenuActivate", EventArgs.Empty)
+                   Ui.Raise(Main.EasyADMenu, "OnMenuActivate", EventArgs.Empty)
                    Assert.False(Main.FindToolStripMenuItem.Enabled)
                    Assert.False(Main.ReplicationHealthCheckGlobalCatalogsToolStripMenuItem.Enabled)
                    Assert.False(Main.ComputersDisabledToolStripMenuItem.Enabled)

@@ -68,6 +68,11 @@ Friend Module Ui
         Return form.ShowDialog()
     End Function
 
+    ' Raises a control's event as a user's click would, through its protected On... method.
+    Public Sub Raise(target As Object, method As String, args As EventArgs)
+        target.GetType.GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {args.GetType}, Nothing).Invoke(target, {args})
+    End Sub
+
     ' Pumps messages until condition holds.
     Public Sub WaitFor(condition As Func(Of Boolean), Optional seconds As Integer = 30)
         Dim Until As Date = Now.AddSeconds(seconds)
