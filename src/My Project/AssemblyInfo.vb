@@ -9,7 +9,7 @@ Imports System.Runtime.InteropServices
 <Assembly: AssemblyDescription("Browses an Active Directory forest")>
 <Assembly: AssemblyCompany("LorveNo")>
 <Assembly: AssemblyProduct("EasyAD")>
-<Assembly: AssemblyCopyright("Copyright © LorveNo 2026")>
+<Assembly: AssemblyCopyright("© Copyright LorveNo 2020. All Rights Reserved.")>
 <Assembly: AssemblyTrademark("")>
 
 <Assembly: ComVisible(False)>
