@@ -145,9 +145,10 @@ Namespace Global.System.DirectoryServices.ActiveDirectory
             Return Read(serverDn).Value("dNSHostName")
         End Function
 
-        Public Function Sites(filter As String, Optional baseDn As String = Nothing) As List(Of ActiveDirectorySite)
+        ' The forest's sites, or the one at siteDn.
+        Public Function Sites(Optional siteDn As String = Nothing) As List(Of ActiveDirectorySite)
             Dim Found As New List(Of ActiveDirectorySite)
-            For Each Site As StubEntry In Search(If(baseDn, SitesDn), If(baseDn Is Nothing, StubLdap.OneLevel, StubLdap.Base), "(&(objectClass=site)" & filter & ")")
+            For Each Site As StubEntry In Search(If(siteDn, SitesDn), If(siteDn Is Nothing, StubLdap.OneLevel, StubLdap.Base), "(objectClass=site)")
                 Found.Add(New ActiveDirectorySite(Me, Site))
             Next
             Return Found
@@ -263,7 +264,7 @@ Namespace Global.System.DirectoryServices.ActiveDirectory
 
         Public ReadOnly Property Sites As List(Of ActiveDirectorySite)
             Get
-                Return Directory.Sites("")
+                Return Directory.Sites()
             End Get
         End Property
 
@@ -556,7 +557,7 @@ Namespace Global.System.DirectoryServices.ActiveDirectory
 
         Public ReadOnly Property Site As ActiveDirectorySite
             Get
-                Return Directory.Sites("", Subnet.Value("siteObject")).First()
+                Return Directory.Sites(Subnet.Value("siteObject")).First()
             End Get
         End Property
 
@@ -595,7 +596,7 @@ Namespace Global.System.DirectoryServices.ActiveDirectory
 
         Public ReadOnly Property Sites As List(Of ActiveDirectorySite)
             Get
-                Return Link.Values("siteList").SelectMany(Function(dn) Directory.Sites("", dn)).ToList()
+                Return Link.Values("siteList").SelectMany(Function(dn) Directory.Sites(dn)).ToList()
             End Get
         End Property
     End Class
