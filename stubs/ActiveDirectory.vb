@@ -121,8 +121,9 @@ Namespace Global.System.DirectoryServices.ActiveDirectory
             Return DomainAt(RootDse("rootDomainNamingContext"))
         End Function
 
-        Public Function Entry(host As String, dn As String) As DirectoryEntry
-            Return New DirectoryEntry(host, Read(dn), User, Password)
+        ' A DirectoryEntry for entry, bound as this user, its path under host.
+        Public Function Entry(host As String, found As StubEntry) As DirectoryEntry
+            Return New DirectoryEntry(host, found, User, Password)
         End Function
 
         ' The domain controller whose server object is at serverDn; a global catalog when its
@@ -185,7 +186,7 @@ Namespace Global.System.DirectoryServices.ActiveDirectory
         End Property
 
         Public Function GetDirectoryEntry() As DirectoryEntry
-            Return Directory.Entry(Name, Dn)
+            Return Directory.Entry(Name, Directory.Read(Dn))
         End Function
 
         Public ReadOnly Property DomainControllers As List(Of DomainController)
@@ -378,7 +379,7 @@ Namespace Global.System.DirectoryServices.ActiveDirectory
 
         ' The server object in the configuration.
         Public Function GetDirectoryEntry() As DirectoryEntry
-            Return New DirectoryEntry(Forest.Name, Server, Directory.User, Directory.Password)
+            Return Directory.Entry(Forest.Name, Server)
         End Function
 
         Public ReadOnly Property InboundConnections As List(Of ReplicationConnection)
@@ -530,7 +531,7 @@ Namespace Global.System.DirectoryServices.ActiveDirectory
         End Property
 
         Public Function GetDirectoryEntry() As DirectoryEntry
-            Return New DirectoryEntry(Directory.ForestRoot().Name, Site, Directory.User, Directory.Password)
+            Return Directory.Entry(Directory.ForestRoot().Name, Site)
         End Function
     End Class
 
@@ -562,7 +563,7 @@ Namespace Global.System.DirectoryServices.ActiveDirectory
         End Property
 
         Public Function GetDirectoryEntry() As DirectoryEntry
-            Return New DirectoryEntry(Directory.ForestRoot().Name, Subnet, Directory.User, Directory.Password)
+            Return Directory.Entry(Directory.ForestRoot().Name, Subnet)
         End Function
     End Class
 
