@@ -53,7 +53,11 @@ Namespace Global.System.DirectoryServices
             Catch ex As LdapException
                 Throw New Runtime.InteropServices.COMException(MessageOf(ex), ex.ResultCode)
             Finally
-                If Connection.Connected Then Connection.Disconnect()
+                ' Now and then Novell.Directory.Ldap fails inside its own disconnect; the results are read by then.
+                Try
+                    If Connection.Connected Then Connection.Disconnect()
+                Catch
+                End Try
             End Try
             Return Found
         End Function
