@@ -129,7 +129,7 @@ Namespace Global.System.DirectoryServices
     End Class
 
     Public Class DirectoryEntry
-        Private ReadOnly Host As String
+        Friend ReadOnly Host As String
         Friend ReadOnly Dn As String
         Friend ReadOnly User As String
         Friend ReadOnly Password As String
@@ -274,10 +274,8 @@ Namespace Global.System.DirectoryServices
         ' as "*" does.
         Public Function FindAll() As SearchResultCollection
             Dim Results As New SearchResultCollection
-            Dim RootPath As String = Root.Path
-            Dim Host As String = RootPath.Substring(0, RootPath.IndexOf("/"c, 7))
             For Each Found As StubEntry In StubLdap.Search(Root.User, Root.Password, Root.Dn, StubLdap.Subtree, Filter.Replace("**", "*"))
-                Results.Add(New SearchResult(Host & "/" & Found.Dn.Replace("/", "\/")))
+                Results.Add(New SearchResult(New DirectoryEntry(Root.Host, Found, Root.User, Root.Password).Path))
             Next
             Return Results
         End Function

@@ -83,9 +83,9 @@ Friend Module Ui
         End While
     End Sub
 
-    ' Runs action; each message box it opens is read and closed. Returns their texts.
     Private ReadOnly Answered As New HashSet(Of Form)
 
+    ' Runs action; each message box it opens is read and closed. Returns their texts.
     Public Function MessagesOf(action As Action) As List(Of String)
         Dim Seen As New List(Of String)
         Dim Tick As New System.Windows.Forms.Timer With {.Interval = 20}
