@@ -53,18 +53,19 @@ Public Class EasyAD
             End If
         End If
         If CheckInternet() = True Then
-            Dim s As String = GetFromWeb(strLicenseURL & "logit.php?email=" & strEmail & "&action=AppStartup")
+            Dim s As String = GetFromWeb(strLicenseURL & "logit.php?email=" & System.Uri.EscapeDataString(strEmail) & "&action=AppStartup")
         End If
         LoadDataObjects()
         ' Sorting is turned on while the tree is still empty, so nodes added later by
         ' LoadDirectory and LoadChildren stay ordered by text.
         TvContainers.Sort()
         ' The terms are asked for only until they are accepted once, because acceptance is saved
-        ' in the registry. Cancelling disposes the main form.
+        ' in the registry. Cancelling disposes the main form and goes no further.
         If strEULA = False Then
             dr = EasyADEULA.ShowDialog(Me)
             If dr = Windows.Forms.DialogResult.Cancel Then
                 Me.Dispose()
+                Exit Sub
             Else
                 Registry.CurrentUser.CreateSubKey(strRegKey)
                 ' The key is opened writable, otherwise SetValue would fail.
@@ -378,7 +379,7 @@ Public Class EasyAD
         EasyADReport.ShowDialog()
     End Sub
     Private Sub UsersWithoutMailAddressToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles UsersWithoutMailAddressToolStripMenuItem.Click
-        StrLDAPQuery = "(&(objectClass=inetOrgPerson)(!(mail=*)))"
+        StrLDAPQuery = "(&(sAMAccountType=805306368)(!(mail=*)))"
         EasyADReport.ShowDialog()
     End Sub
     Private Sub AllGroupsToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles AllGroupsToolStripMenuItem.Click

@@ -145,6 +145,9 @@ Public Class EasyADDomainControllers
     Private Sub BwDCs_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BwDCs.RunWorkerCompleted
         EnableButtons()
         Spinner.Visible = False
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(Me, e.Error.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
     End Sub
 
     Private Sub BwDCs_ProgressChanged(sender As Object, e As ProgressChangedEventArgs) Handles BwDCs.ProgressChanged

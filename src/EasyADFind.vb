@@ -55,7 +55,11 @@ Public Class EasyADFind
 			While Not IsNothing(LviResult)
 				Application.DoEvents()
 			End While
+			ADObject.Dispose()
 		Next
+		ADSearchResCollection.Dispose()
+		ADDirectorySearcher.Dispose()
+		ADDirectoryEntry.Dispose()
 	End Sub
 
 	Private Sub BwFind_ProgressChanged(sender As Object, e As System.ComponentModel.ProgressChangedEventArgs) Handles BwFind.ProgressChanged
@@ -71,6 +75,9 @@ Public Class EasyADFind
 		ButCopy.Enabled = True
 		ButOK.Enabled = True
 		TxtFind.Enabled = True
+		If e.Error IsNot Nothing Then
+			MessageBox.Show(Me, e.Error.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+		End If
 	End Sub
 
 	Private Sub ButCopy_Click(sender As System.Object, e As System.EventArgs) Handles ButCopy.Click

@@ -34,9 +34,13 @@ Public Class EasyADForest
             MessageBox.Show(Me, ex.Message, "Trust Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
-        'Load the child domains of each domain
+        'Load the child domains of the forest root, and each further domain tree under a node of its own
         For Each objChildDomain As Domain In EasyADShared.ADForest.Domains
-            LoadChildren(NewNode, objChildDomain)
+            If IsNothing(objChildDomain.Parent) Then
+                Dim TreeRoot As TreeNode = NewNode
+                If objChildDomain.Name <> EasyADShared.ADForest.Name Then TreeRoot = NewNode.Nodes.Add(objChildDomain.Name)
+                LoadChildren(TreeRoot, objChildDomain)
+            End If
         Next
 
         'Expand the root node.

@@ -105,6 +105,7 @@ Public Class EasyADGlobalCatalogs
                     While Not IsNothing(LviGC)
                         Application.DoEvents()
                     End While
+                    GC.Dispose()
 
                 Catch ex As Exception
                 End Try
@@ -137,6 +138,7 @@ Public Class EasyADGlobalCatalogs
                     While Not IsNothing(LviGC)
                         Application.DoEvents()
                     End While
+                    GC.Dispose()
 
                 Catch ex As Exception
                 End Try
@@ -156,12 +158,15 @@ Public Class EasyADGlobalCatalogs
     End Sub
 
     ''' <summary>
-    ''' This runs even if DoWork throws, so the buttons always come back.
+    ''' This runs even if DoWork throws, so the buttons always come back, and the error is shown.
     ''' </summary>
     Private Sub BwGCs_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BwGCs.RunWorkerCompleted
         Spinner.Visible = False
 
         EnableButtons()
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(Me, e.Error.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
     End Sub
 
 End Class

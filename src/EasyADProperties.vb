@@ -88,10 +88,10 @@ Public Class EasyADProperties
         Dim deMemberOf As DirectoryEntry
         Dim LviItem As ListViewItem
         ' A single value arrives as a String and several as an array. Each value is a
-        ' distinguished name bound under the domain name.
+        ' distinguished name bound under the domain name, a "/" in it escaped as the path needs.
         If ObjMemberOf.GetType.ToString = "System.String" Then
             strMemberOf = ObjMemberOf
-            deMemberOf = GetDirectoryEntry(("LDAP://" & ADDomain.Name & "/" & strMemberOf).ToString)
+            deMemberOf = GetDirectoryEntry(("LDAP://" & ADDomain.Name & "/" & strMemberOf.Replace("/", "\/")).ToString)
             LviItem = New ListViewItem
             ' Name is the relative name, so "CN=Admins" is shown as "Admins".
             LviItem.Text = deMemberOf.Name.Replace("CN=", "")
@@ -101,10 +101,11 @@ Public Class EasyADProperties
             Catch ex As Exception
             End Try
             LvMemberOf.Items.Add(LviItem)
+            deMemberOf.Dispose()
 
         Else
             For Each strMemberOf In ObjMemberOf
-                deMemberOf = GetDirectoryEntry(("LDAP://" & ADDomain.Name & "/" & strMemberOf).ToString)
+                deMemberOf = GetDirectoryEntry(("LDAP://" & ADDomain.Name & "/" & strMemberOf.Replace("/", "\/")).ToString)
                 LviItem = New ListViewItem
                 LviItem.Text = deMemberOf.Name.Replace("CN=", "")
                 Try
@@ -112,6 +113,7 @@ Public Class EasyADProperties
                 Catch ex As Exception
                 End Try
                 LvMemberOf.Items.Add(LviItem)
+                deMemberOf.Dispose()
 
             Next
         End If
@@ -125,7 +127,7 @@ Public Class EasyADProperties
         Dim LviItem As ListViewItem
         If ObjMember.GetType.ToString = "System.String" Then
             strMember = ObjMember
-            deMember = GetDirectoryEntry(("LDAP://" & ADDomain.Name & "/" & strMember).ToString)
+            deMember = GetDirectoryEntry(("LDAP://" & ADDomain.Name & "/" & strMember.Replace("/", "\/")).ToString)
             LviItem = New ListViewItem
             LviItem.Text = deMember.Name.Replace("CN=", "")
             Try
@@ -133,10 +135,11 @@ Public Class EasyADProperties
             Catch ex As Exception
             End Try
             LvMember.Items.Add(LviItem)
+            deMember.Dispose()
 
         Else
             For Each strMember In ObjMember
-                deMember = GetDirectoryEntry(("LDAP://" & ADDomain.Name & "/" & strMember).ToString)
+                deMember = GetDirectoryEntry(("LDAP://" & ADDomain.Name & "/" & strMember.Replace("/", "\/")).ToString)
                 LviItem = New ListViewItem
                 LviItem.Text = deMember.Name.Replace("CN=", "")
                 Try
@@ -144,6 +147,7 @@ Public Class EasyADProperties
                 Catch ex As Exception
                 End Try
                 LvMember.Items.Add(LviItem)
+                deMember.Dispose()
 
             Next
         End If

@@ -123,13 +123,17 @@ Public Class EasyADReplicationHealth
     End Sub
 
     ''' <summary>
-    ''' This runs whether DoWork finished or threw, so the buttons always come back.
+    ''' This runs whether DoWork finished or threw, so the buttons always come back, and an error
+    ''' is shown so that a cut-short list is not taken for the whole report.
     ''' </summary>
     Private Sub BwReport_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BwReport.RunWorkerCompleted
         'The report is done, more or less, enable the UI compenents the user would expect to now be enable.
         ButOK.Enabled = True
         ButCopy.Enabled = True
         Spinner.Visible = False
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(Me, e.Error.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
     End Sub
 
     Private Sub ButCopy_Click(sender As Object, e As EventArgs) Handles ButCopy.Click

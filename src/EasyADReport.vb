@@ -93,6 +93,8 @@ Public Class EasyADReport
             Loop
 
         Next
+        srcResults.Dispose()
+        dsSearcher.Dispose()
 
     End Sub
 
@@ -113,8 +115,12 @@ Public Class EasyADReport
         ' Re-enable the UI.
         ButOK.Enabled = True
         ButCopy.Enabled = True
-        ' RunWorkerCompleted is raised even if DoWork throws, so the UI is always restored.
+        ' RunWorkerCompleted is raised even if DoWork throws, so the UI is always restored, and
+        ' the error is shown so that a cut-short list is not taken for the whole report.
         Spinner.Visible = False
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(Me, e.Error.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
     End Sub
 
     Private Sub ButCopy_Click(sender As Object, e As System.EventArgs) Handles ButCopy.Click

@@ -69,6 +69,7 @@ Public Class EasyADSNProperties
     End Sub
 
     Private Sub LoadAttributes()
+        ADObject.Dispose()
         ADObject = ADSNObject.GetDirectoryEntry
         Dim properties = ADObject.Properties.GetEnumerator
         While properties.MoveNext

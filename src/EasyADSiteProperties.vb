@@ -75,6 +75,7 @@ Public Class EasyADSiteProperties
     End Sub
 
     Private Sub LoadAttributes()
+        ADObject.Dispose()
         ADObject = ADSiteObject.GetDirectoryEntry
         For Each P As System.DirectoryServices.PropertyValueCollection In _
                 ADObject.Properties

@@ -183,6 +183,7 @@ Module EasyADShared
             Dim request As System.Net.HttpWebRequest = DirectCast(System.Net.WebRequest.Create(strURL), System.Net.HttpWebRequest)
             Dim response As System.Net.HttpWebResponse = DirectCast(request.GetResponse(), System.Net.HttpWebResponse)
             GetFromWeb = (New System.IO.StreamReader(response.GetResponseStream())).ReadToEnd()
+            response.Close()
 
         Catch ex As Exception
             GetFromWeb = "ERROR"

@@ -195,6 +195,13 @@ Namespace Global.System.DirectoryServices.ActiveDirectory
             End Get
         End Property
 
+        ' The domain one label above this one; Nothing for the root of a domain tree.
+        Public ReadOnly Property Parent As Domain
+            Get
+                Return Directory.DomainNamed(Name.Substring(Name.IndexOf("."c) + 1))
+            End Get
+        End Property
+
         ' The domains one label below this one.
         Public ReadOnly Property Children As List(Of Domain)
             Get
@@ -295,6 +302,8 @@ Namespace Global.System.DirectoryServices.ActiveDirectory
     End Class
 
     Public MustInherit Class DirectoryServer
+        Implements IDisposable
+
         Friend ReadOnly Directory As StubDirectory
         Friend ReadOnly Server As StubEntry
 
@@ -315,6 +324,10 @@ Namespace Global.System.DirectoryServices.ActiveDirectory
                 Return StubLdap.RdnValue(StubLdap.ParentDn(StubLdap.ParentDn(Server.Dn)))
             End Get
         End Property
+
+        ' Each search holds its connection only while it runs; nothing is left to release.
+        Public Sub Dispose() Implements IDisposable.Dispose
+        End Sub
     End Class
 
     Public Class DomainController

@@ -128,7 +128,11 @@ Namespace Global.System.DirectoryServices
         End Function
     End Class
 
+    ' Components, as the real ones are; each search holds its connection only while it runs, so
+    ' disposing has nothing more to release.
     Public Class DirectoryEntry
+        Inherits ComponentModel.Component
+
         Friend ReadOnly Host As String
         Friend ReadOnly Dn As String
         Friend ReadOnly User As String
@@ -262,6 +266,8 @@ Namespace Global.System.DirectoryServices
     End Class
 
     Public Class DirectorySearcher
+        Inherits ComponentModel.Component
+
         Private ReadOnly Root As DirectoryEntry
         Private ReadOnly Filter As String
 
@@ -283,6 +289,11 @@ Namespace Global.System.DirectoryServices
 
     Public Class SearchResultCollection
         Inherits List(Of SearchResult)
+        Implements IDisposable
+
+        ' The results are read in full by FindAll; nothing is held open.
+        Public Sub Dispose() Implements IDisposable.Dispose
+        End Sub
     End Class
 
     Public Class SearchResult

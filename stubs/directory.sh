@@ -7,7 +7,7 @@ set -euo pipefail
 here=$(cd "$(dirname "$0")" && pwd)
 port=${EASYAD_LDAP_PORT:-38901}
 run=${EASYAD_LDAP_RUN:-/tmp/easyad-ldap}
-suffixes=("DC=child,DC=easyad,DC=test" "CN=Configuration,DC=easyad,DC=test" "DC=easyad,DC=test")
+suffixes=("DC=lab,DC=child,DC=easyad,DC=test" "DC=child,DC=easyad,DC=test" "CN=Configuration,DC=easyad,DC=test" "DC=easyad,DC=test" "DC=easyad,DC=example")
 
 stop() {
     if [ -f "$run/slapd.pid" ]; then

@@ -211,7 +211,7 @@ Public Class ObjectTests
                    Assert.Equal("Carol White", Report(Main.UsersDontRequirePasswordToolStripMenuItem))
                    Assert.Equal("Administrator,Erin Green", Report(Main.UsersPasswordNeverExpiresToolStripMenuItem))
                    Assert.Equal("Alice Smith,Carol White,Dave Brown,Sales Team", Report(Main.UsersMailRecipientsToolStripMenuItem))
-                   Assert.Equal("Erin Green", Report(Main.UsersWithoutMailAddressToolStripMenuItem))
+                   Assert.Equal("Administrator,Bob Jones,Carol White,Erin Green,Gina Hall", Report(Main.UsersWithoutMailAddressToolStripMenuItem))
                    Assert.Equal("Administrator", Report(Main.UsersAdministratorsToolStripMenuItem))
                    Assert.Equal("Administrators,Domain Admins,Empty Group,Sales Team", Report(Main.AllGroupsToolStripMenuItem))
                    Assert.Equal("Empty Group", Report(Main.GroupsEmptyToolStripMenuItem))
@@ -219,6 +219,8 @@ Public Class ObjectTests
                    Assert.Equal("Frank Miller", Report(Main.AllContactsToolStripMenuItem))
                    Assert.Equal("DC01,DC02,WS01,WS02", Report(Main.AllComputersToolStripMenuItem))
                    Assert.Equal("WS02", Report(Main.ComputersDisabledToolStripMenuItem))
+                   ' A query that fails is reported, not shown as an empty report.
+                   Assert.Equal({"The server is not operational."}, Ui.MessagesWhileUnreachable(Sub() Assert.Equal("", Report(Main.AllADUsersToolStripMenuItem))))
                    Main.Dispose()
                End Sub)
     End Sub

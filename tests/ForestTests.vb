@@ -65,9 +65,10 @@ Public Class ForestTests
                    Ui.WhenShown(Hierarchy, Sub()
                                                Dim Root As TreeNode = Hierarchy.TvForest.Nodes(0)
                                                Assert.Equal("easyad.test", Root.Text)
-                                               Assert.Equal("child.easyad.test,partner.example", DirectoryTests.Texts(Root.Nodes))
+                                               Assert.Equal("child.easyad.test,easyad.example,partner.example", DirectoryTests.Texts(Root.Nodes))
                                                Assert.Equal("Forest - Outbound", DirectoryTests.Node(Root, "partner.example").ToolTipText)
                                                Dim Child As TreeNode = DirectoryTests.Node(Root, "child.easyad.test")
+                                               Assert.Equal("easyad.test,lab.child.easyad.test", DirectoryTests.Texts(Child.Nodes))
                                                Assert.Equal("ParentChild - Bidirectional", DirectoryTests.Node(Child, "easyad.test").ToolTipText)
                                                Hierarchy.TvForest.SelectedNode = Child
                                                Ui.WhenShown(Connect, Sub()
@@ -104,6 +105,7 @@ Public Class ForestTests
                    Dim Row As ListViewItem = Dialog.LvReport.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "DC03.child.easyad.test")
                    Assert.Equal({"Rpc", "CN=Configuration,DC=easyad,DC=test"}, {Row.SubItems(7).Text, Row.SubItems(8).Text})
                    Assert.Equal(New Date(2026, 12, 14, 7, 5, 0).ToString, Row.SubItems(6).Text)
+                   Assert.Equal({"The server is not operational."}, Ui.MessagesWhileUnreachable(Sub() Assert.Empty(Health(Main.ReplicationHealthCheckToolStripMenuItem))))
                    Main.Dispose()
                End Sub)
     End Sub

@@ -105,4 +105,15 @@ Friend Module Ui
         End Try
         Return Seen
     End Function
+
+    ' Runs action while the directory stand-in cannot be reached; returns the message boxes shown.
+    Public Function MessagesWhileUnreachable(action As Action) As List(Of String)
+        Dim Server As String = Environment.GetEnvironmentVariable("EASYAD_LDAP_SERVER")
+        Environment.SetEnvironmentVariable("EASYAD_LDAP_SERVER", "127.0.0.1:1")
+        Try
+            Return MessagesOf(action)
+        Finally
+            Environment.SetEnvironmentVariable("EASYAD_LDAP_SERVER", Server)
+        End Try
+    End Function
 End Module
