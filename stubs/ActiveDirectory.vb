@@ -195,17 +195,22 @@ Namespace Global.System.DirectoryServices.ActiveDirectory
             End Get
         End Property
 
+        ' "child.easyad.test" gives "easyad.test": the name one label above.
+        Private Shared Function ParentName(name As String) As String
+            Return name.Substring(name.IndexOf("."c) + 1)
+        End Function
+
         ' The domain one label above this one; Nothing for the root of a domain tree.
         Public ReadOnly Property Parent As Domain
             Get
-                Return Directory.DomainNamed(Name.Substring(Name.IndexOf("."c) + 1))
+                Return Directory.DomainNamed(ParentName(Name))
             End Get
         End Property
 
         ' The domains one label below this one.
         Public ReadOnly Property Children As List(Of Domain)
             Get
-                Return Directory.Domains().Where(Function(d) d.Name.Substring(d.Name.IndexOf("."c) + 1) = Name).ToList()
+                Return Directory.Domains().Where(Function(d) ParentName(d.Name) = Name).ToList()
             End Get
         End Property
 
@@ -225,8 +230,7 @@ Namespace Global.System.DirectoryServices.ActiveDirectory
             If (Attributes And 8) <> 0 Then Return TrustType.Forest
             If trust.Value("trustType") = "3" Then Return TrustType.Kerberos
             If (Attributes And 32) = 0 Then Return TrustType.External
-            Dim ParentOf = Function(n As String) n.Substring(n.IndexOf("."c) + 1)
-            If ParentOf(Partner) = Name OrElse ParentOf(Name) = Partner Then Return TrustType.ParentChild
+            If ParentName(Partner) = Name OrElse ParentName(Name) = Partner Then Return TrustType.ParentChild
             Dim Root As String = Directory.ForestRoot().Name
             If Partner = Root OrElse Name = Root Then Return TrustType.TreeRoot
             Return TrustType.CrossLink
