@@ -16,7 +16,7 @@ Public Class EasyADSiteProperties
     ''' directory queries block the UI thread. It also wipes any values left from an earlier
     ''' showing.
     ''' </summary>
-    Private Sub EasyADSNProperties_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+    Private Sub EasyADSiteProperties_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         ClearData()
         Me.Refresh()
         Application.DoEvents()
