@@ -71,9 +71,7 @@ Public Class EasyADSNProperties
     Private Sub LoadAttributes()
         ADObject.Dispose()
         ADObject = ADSNObject.GetDirectoryEntry
-        Dim properties = ADObject.Properties.GetEnumerator
-        While properties.MoveNext
-            Dim p = DirectCast(properties.Current, DirectoryServices.PropertyValueCollection)
+        For Each p As DirectoryServices.PropertyValueCollection In ADObject.Properties
             ' Multi-valued and binary attributes are left out, because their Value is an array
             ' whose ToString gives a "System." type name instead of readable text.
             If p.Value.ToString.StartsWith("System.") = False Then
@@ -82,7 +80,7 @@ Public Class EasyADSNProperties
                 lvi.SubItems.Add(p.Value.ToString & " ")
                 LvAttributes.Items.Add(lvi)
             End If
-        End While
+        Next
 
     End Sub
 
