@@ -54,8 +54,6 @@ Public Class EasyADProperties
         TxtSchema.Text = ADObject.SchemaClassName
 
 
-        With ADObject.Properties
-
         For Each Attribut As PropertyValueCollection In ADObject.Properties
             ' A multi-valued attribute's Value is an array whose ToString is its type name, such
             ' as "System.Object[]". Such attributes stay off the list, but memberOf and member are
@@ -79,8 +77,6 @@ Public Class EasyADProperties
                 End If
             End If
         Next
-
-        End With
     End Sub
 
     Private Sub ShowMemberOf(ObjMemberOf As Object)
@@ -91,7 +87,7 @@ Public Class EasyADProperties
         ' distinguished name bound under the domain name, a "/" in it escaped as the path needs.
         If ObjMemberOf.GetType.ToString = "System.String" Then
             strMemberOf = ObjMemberOf
-            deMemberOf = GetDirectoryEntry(("LDAP://" & ADDomain.Name & "/" & strMemberOf.Replace("/", "\/")).ToString)
+            deMemberOf = GetDirectoryEntry("LDAP://" & ADDomain.Name & "/" & strMemberOf.Replace("/", "\/"))
             LviItem = New ListViewItem
             ' Name is the relative name, so "CN=Admins" is shown as "Admins".
             LviItem.Text = deMemberOf.Name.Replace("CN=", "")
@@ -105,7 +101,7 @@ Public Class EasyADProperties
 
         Else
             For Each strMemberOf In ObjMemberOf
-                deMemberOf = GetDirectoryEntry(("LDAP://" & ADDomain.Name & "/" & strMemberOf.Replace("/", "\/")).ToString)
+                deMemberOf = GetDirectoryEntry("LDAP://" & ADDomain.Name & "/" & strMemberOf.Replace("/", "\/"))
                 LviItem = New ListViewItem
                 LviItem.Text = deMemberOf.Name.Replace("CN=", "")
                 Try
@@ -127,7 +123,7 @@ Public Class EasyADProperties
         Dim LviItem As ListViewItem
         If ObjMember.GetType.ToString = "System.String" Then
             strMember = ObjMember
-            deMember = GetDirectoryEntry(("LDAP://" & ADDomain.Name & "/" & strMember.Replace("/", "\/")).ToString)
+            deMember = GetDirectoryEntry("LDAP://" & ADDomain.Name & "/" & strMember.Replace("/", "\/"))
             LviItem = New ListViewItem
             LviItem.Text = deMember.Name.Replace("CN=", "")
             Try
@@ -139,7 +135,7 @@ Public Class EasyADProperties
 
         Else
             For Each strMember In ObjMember
-                deMember = GetDirectoryEntry(("LDAP://" & ADDomain.Name & "/" & strMember.Replace("/", "\/")).ToString)
+                deMember = GetDirectoryEntry("LDAP://" & ADDomain.Name & "/" & strMember.Replace("/", "\/"))
                 LviItem = New ListViewItem
                 LviItem.Text = deMember.Name.Replace("CN=", "")
                 Try
