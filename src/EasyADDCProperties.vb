@@ -82,21 +82,21 @@ Public Class EasyADDCProperties
         ' This replaces the shared ADObject, so it refers to this controller's entry afterwards.
         EasyADShared.ADObject = EasyADShared.ADDCObject.GetDirectoryEntry
 
-        For Each property_ As DirectoryServices.PropertyValueCollection In EasyADShared.ADObject.Properties
+        For Each objProperty As DirectoryServices.PropertyValueCollection In EasyADShared.ADObject.Properties
 
             ' Skips values whose text is only a .NET type name, such as multi-valued attributes,
             ' which show as "System.Object[]".
-            If Not property_.Value.ToString().StartsWith("System.") Then
+            If Not objProperty.Value.ToString().StartsWith("System.") Then
 
                 Dim item As New ListViewItem()
-                item.Text = property_.PropertyName
-                item.SubItems.Add(property_.Value.ToString() & " ")
+                item.Text = objProperty.PropertyName
+                item.SubItems.Add(objProperty.Value.ToString() & " ")
 
                 LvAttributes.Items.Add(item)
 
             End If
 
-        Next property_
+        Next objProperty
     End Sub
 
     Private Sub LoadConnections()
